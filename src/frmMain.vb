@@ -111,7 +111,7 @@ Public Class frmMain
         End
     End Sub
 
-    Private Sub Form_Activate()
+    Private Sub Form_Activate() Handles Me.Activated
         txtGSID.Focus()
     End Sub
 
